@@ -1,0 +1,79 @@
+namespace ADVDAUDIOLib
+{
+
+   /// <summary>
+   /// Receives the control's event calls through the _DADVDAUDIOEvents interface;
+   /// ClassInterfaceType.None keeps any extra class interface off this sink.
+   /// </summary>
+   [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
+   [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
+   public sealed class _DADVDAUDIOEvents_SinkHelper : _DADVDAUDIOEvents
+   {
+
+       public _DADVDAUDIOEvents_RefreshDVDEventHandler m_RefreshDVDDelegate;
+
+       public _DADVDAUDIOEvents_PlayCurTimeEventHandler m_PlayCurTimeDelegate;
+
+       public _DADVDAUDIOEvents_ErrorMessageEventHandler m_ErrorMessageDelegate;
+
+       public _DADVDAUDIOEvents_EncodeFileEndEventHandler m_EncodeFileEndDelegate;
+
+       /// <summary>
+       /// Cookie from the connection point; it stays 0 until a connection sets it.
+       /// </summary>
+       public int m_dwCookie; // = 0
+
+       public void RefreshDVD(string text1, string text2, double value1, double value2)
+       {
+           // With no handler attached the event is dropped silently.
+           if( m_RefreshDVDDelegate != null ) {
+
+               // Arguments reach the handler unchanged; a handler that throws propagates back
+               // through the COM call.
+               m_RefreshDVDDelegate(text1, text2, value1, value2); return; 
+
+           }
+       }
+
+       public void PlayCurTime(double time)
+       {
+           if( m_PlayCurTimeDelegate != null ) {
+
+               m_PlayCurTimeDelegate(time); return; 
+
+           }
+       }
+
+       public void ErrorMessage(string message)
+       {
+           if( m_ErrorMessageDelegate != null ) {
+
+               m_ErrorMessageDelegate(message); return; 
+
+           }
+       }
+
+       public void EncodeFileEnd(string fileName)
+       {
+           if( m_EncodeFileEndDelegate != null ) {
+
+               m_EncodeFileEndDelegate(fileName); return; 
+
+           }
+       }
+
+       /// <summary>
+       /// Internal, so only this assembly creates sinks; all handlers start unattached.
+       /// </summary>
+       internal _DADVDAUDIOEvents_SinkHelper()
+       {
+           m_dwCookie = 0;
+           m_RefreshDVDDelegate = null;
+           m_PlayCurTimeDelegate = null;
+           m_ErrorMessageDelegate = null;
+           m_EncodeFileEndDelegate = null;
+       }
+
+   }
+
+}
