@@ -59,4 +59,64 @@ namespace AxADVDAUDIOLib {
 
 
 	public delegate void _DADVDAUDIOEvents_RefreshDVDEventHandler(object sender, _DADVDAUDIOEvents_RefreshDVDEvent e);
+
+	/// <summary>
+	/// The recorder control as a form places it. Mono's AxHost can host nothing, so this is a plain
+	/// Control that gets the control by its ProgId and advises a multicaster on its events.
+	/// </summary>
+	public class AxADVDAUDIO : Control {
+		private ADVDAUDIOLib._DADVDAUDIO ocx;
+		private AxADVDAUDIOEventMulticaster eventMulticaster;
+
+		public AxADVDAUDIO(){
+			this.ocx = Microsoft.VisualBasic.Interaction.CreateObject("ADVDAUDIO.ADVDAUDIOCtrl.1") as ADVDAUDIOLib._DADVDAUDIO;
+			this.eventMulticaster = new AxADVDAUDIOEventMulticaster(this);
+			System.Guid iid = typeof(ADVDAUDIOLib._DADVDAUDIOEvents).GUID;
+			System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint;
+			((System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)this.ocx).FindConnectionPoint(ref iid, out connectionPoint);
+			int cookie;
+			connectionPoint.Advise(this.eventMulticaster, out cookie);
+		}
+
+		public event _DADVDAUDIOEvents_RefreshDVDEventHandler RefreshDVD;
+		public event _DADVDAUDIOEvents_PlayCurTimeEventHandler PlayCurTime;
+		public event _DADVDAUDIOEvents_ErrorMessageEventHandler ErrorMessage;
+		public event _DADVDAUDIOEvents_EncodeFileEndEventHandler EncodeFileEnd;
+
+		public virtual bool SetWMVProFile(string profile){
+			return this.ocx.SetWMVProFile(profile);
+		}
+
+		public virtual short GetWMVAudioCoderCount(){
+			return this.ocx.GetWMVAudioCoderCount();
+		}
+
+		public virtual string GetWMVAudioCoderName(short index){
+			return this.ocx.GetWMVAudioCoderName(index);
+		}
+
+		public virtual void SetWMVVideoSize(short width, short height){
+			this.ocx.SetWMVVideoSize(width, height);
+		}
+
+		public virtual void SetWMVAudioIndex(short index){
+			this.ocx.SetWMVAudioIndex(index);
+		}
+
+		internal void RaiseOnRefreshDVD(object sender, _DADVDAUDIOEvents_RefreshDVDEvent e){
+			if (this.RefreshDVD != null) this.RefreshDVD(sender, e);
+		}
+
+		internal void RaiseOnPlayCurTime(object sender, _DADVDAUDIOEvents_PlayCurTimeEvent e){
+			if (this.PlayCurTime != null) this.PlayCurTime(sender, e);
+		}
+
+		internal void RaiseOnErrorMessage(object sender, _DADVDAUDIOEvents_ErrorMessageEvent e){
+			if (this.ErrorMessage != null) this.ErrorMessage(sender, e);
+		}
+
+		internal void RaiseOnEncodeFileEnd(object sender, _DADVDAUDIOEvents_EncodeFileEndEvent e){
+			if (this.EncodeFileEnd != null) this.EncodeFileEnd(sender, e);
+		}
+	}
 }

@@ -57,6 +57,38 @@ namespace ADVDAUDIOLib
 	public delegate void _DADVDAUDIOEvents_RefreshDVDEventHandler([global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.BStr)] string title, [global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.BStr)] string filename, double starttime, double endtime);
 	
 	/// <summary>
+	/// Dispatch interface of the control, with the WMV methods that the program calls. Like the
+	/// event interface, it is routed by DispId.
+	/// </summary>
+	[global::System.Runtime.InteropServices.ComImportAttribute()]
+	[global::System.Runtime.InteropServices.GuidAttribute("970D739A-7811-4BAD-A34C-FD05E16C6ADC")]
+	[global::System.Runtime.InteropServices.InterfaceTypeAttribute(global::System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
+	[global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
+	public interface _DADVDAUDIO {
+		[global::System.Runtime.InteropServices.DispIdAttribute(1)]
+		bool SetWMVProFile(
+			[global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.BStr)] 
+			string profile);
+		
+		[global::System.Runtime.InteropServices.DispIdAttribute(2)]
+		short GetWMVAudioCoderCount();
+		
+		[global::System.Runtime.InteropServices.DispIdAttribute(3)]
+		[return: global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.BStr)]
+		string GetWMVAudioCoderName(
+			short index);
+		
+		[global::System.Runtime.InteropServices.DispIdAttribute(4)]
+		void SetWMVVideoSize(
+			short width, 
+			short height);
+		
+		[global::System.Runtime.InteropServices.DispIdAttribute(5)]
+		void SetWMVAudioIndex(
+			short index);
+	}
+	
+	/// <summary>
 	/// Outgoing dispatch (event source) interface of the control. Because it is IDispatch-only,
 	/// calls are routed by DispId, not by the order of the methods, so each DispId must keep
 	/// matching the control's type library. Renaming a method is harmless, but changing a number

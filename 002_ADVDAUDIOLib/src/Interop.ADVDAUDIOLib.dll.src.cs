@@ -76,4 +76,62 @@ namespace ADVDAUDIOLib
 
    }
 
+   /// <summary>
+   /// Attaches handlers to a control's events: each added handler gets its own sink, advised on the
+   /// control's _DADVDAUDIOEvents connection point, and removing the handler unadvises that sink.
+   /// </summary>
+   public sealed class _DADVDAUDIOEvents_EventProvider
+   {
+
+       private System.Runtime.InteropServices.ComTypes.IConnectionPoint m_ConnectionPoint;
+
+       private System.Collections.Generic.List<_DADVDAUDIOEvents_SinkHelper> m_aEventSinkHelpers = new System.Collections.Generic.List<_DADVDAUDIOEvents_SinkHelper>();
+
+       public _DADVDAUDIOEvents_EventProvider(object control)
+       {
+           System.Guid iid = typeof(_DADVDAUDIOEvents).GUID;
+           ((System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)control).FindConnectionPoint(ref iid, out m_ConnectionPoint);
+       }
+
+       private void Advise(_DADVDAUDIOEvents_SinkHelper sink)
+       {
+           m_ConnectionPoint.Advise(sink, out sink.m_dwCookie);
+           m_aEventSinkHelpers.Add(sink);
+       }
+
+       private void Unadvise(System.Predicate<_DADVDAUDIOEvents_SinkHelper> holdsHandler)
+       {
+           _DADVDAUDIOEvents_SinkHelper sink = m_aEventSinkHelpers.Find(holdsHandler);
+           if( sink != null ) {
+               m_ConnectionPoint.Unadvise(sink.m_dwCookie);
+               m_aEventSinkHelpers.Remove(sink);
+           }
+       }
+
+       public event _DADVDAUDIOEvents_RefreshDVDEventHandler RefreshDVD
+       {
+           add { Advise(new _DADVDAUDIOEvents_SinkHelper { m_RefreshDVDDelegate = value }); }
+           remove { Unadvise(sink => sink.m_RefreshDVDDelegate == value); }
+       }
+
+       public event _DADVDAUDIOEvents_PlayCurTimeEventHandler PlayCurTime
+       {
+           add { Advise(new _DADVDAUDIOEvents_SinkHelper { m_PlayCurTimeDelegate = value }); }
+           remove { Unadvise(sink => sink.m_PlayCurTimeDelegate == value); }
+       }
+
+       public event _DADVDAUDIOEvents_ErrorMessageEventHandler ErrorMessage
+       {
+           add { Advise(new _DADVDAUDIOEvents_SinkHelper { m_ErrorMessageDelegate = value }); }
+           remove { Unadvise(sink => sink.m_ErrorMessageDelegate == value); }
+       }
+
+       public event _DADVDAUDIOEvents_EncodeFileEndEventHandler EncodeFileEnd
+       {
+           add { Advise(new _DADVDAUDIOEvents_SinkHelper { m_EncodeFileEndDelegate = value }); }
+           remove { Unadvise(sink => sink.m_EncodeFileEndDelegate == value); }
+       }
+
+   }
+
 }

@@ -37,4 +37,8 @@ Friend Class Dialog2
         End If
         Me.Close()
     End Sub
+
+    Private Sub CancelButton_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CancelButton_Renamed.Click
+        Me.Close()
+    End Sub
 End Class
