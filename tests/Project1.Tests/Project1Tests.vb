@@ -64,6 +64,21 @@ Public Class Project1Tests
     End Sub
 
     <Fact>
+    Public Sub StartRunsForm1AsTheMainWindow()
+        Dim mainWindowShown = False
+        Dim whenIdle As EventHandler = Nothing
+        whenIdle = Sub()
+                       RemoveHandler Windows.Forms.Application.Idle, whenIdle
+                       mainWindowShown = Global.Project1.My.MyProject.Forms.Form1.Visible
+                       Windows.Forms.Application.ExitThread()
+                   End Sub
+        AddHandler Windows.Forms.Application.Idle, whenIdle
+        Global.Project1.My.MyApplication.Main(New String() {})
+
+        Assert.True(mainWindowShown)
+    End Sub
+
+    <Fact>
     Public Sub MainWindowButtonOpensDialog2()
         Dim mainWindow = Global.Project1.My.MyProject.Forms.Form1
         Dim dialog = Global.Project1.My.MyProject.Forms.Dialog2
