@@ -28,10 +28,11 @@ Friend Class Dialog2
 
     Private Sub OKButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OKButton.Click
         Dim audxio_index As Short
-        ' Size and coder index are sent only when both width and height exceed 64; otherwise the
-        ' dialog closes with recorder settings unchanged.
-        If CShort(Text1.Text) > 64 AndAlso CShort(Text2.Text) > 64 Then
-            Form1.ADVDAUDIO1.SetWMVVideoSize(CShort(Text1.Text), CShort(Text2.Text))
+        Dim videoWidth, videoHeight As Short
+        ' Size and coder index are sent only when both width and height are whole numbers that fit
+        ' a Short and exceed 64; otherwise the dialog closes with recorder settings unchanged.
+        If Short.TryParse(Text1.Text, videoWidth) AndAlso Short.TryParse(Text2.Text, videoHeight) AndAlso videoWidth > 64 AndAlso videoHeight > 64 Then
+            Form1.ADVDAUDIO1.SetWMVVideoSize(videoWidth, videoHeight)
             audxio_index = CShort(Combo1.SelectedIndex)
             Form1.ADVDAUDIO1.SetWMVAudioIndex(audxio_index)
         End If

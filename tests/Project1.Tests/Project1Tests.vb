@@ -45,13 +45,15 @@ Public Class Project1Tests
     End Sub
 
     <Fact>
-    Public Sub OkWithASmallWidthSendsNothing()
-        Dim dialog = ShownDialog()
-        dialog.Text1.Text = "10"
-        dialog.OKButton.PerformClick()
+    Public Sub OkWithASmallOrEmptyWidthSendsNothing()
+        For Each width In {"10", ""}
+            Dim dialog = ShownDialog()
+            dialog.Text1.Text = width
+            dialog.OKButton.PerformClick()
 
-        Assert.Equal("", recorderOutput.ToString())
-        Assert.True(dialog.IsDisposed)
+            Assert.Equal("", recorderOutput.ToString())
+            Assert.True(dialog.IsDisposed)
+        Next
     End Sub
 
     <Fact>
