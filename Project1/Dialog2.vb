@@ -27,14 +27,14 @@ Friend Class Dialog2
     End Sub
 
     Private Sub OKButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OKButton.Click
-        Dim audxio_index As Short
+        Dim audio_index As Short
         Dim videoWidth, videoHeight As Short
         ' Size and coder index are sent only when both width and height are whole numbers that fit
         ' a Short and exceed 64; otherwise the dialog closes with recorder settings unchanged.
         If Short.TryParse(Text1.Text, videoWidth) AndAlso Short.TryParse(Text2.Text, videoHeight) AndAlso videoWidth > 64 AndAlso videoHeight > 64 Then
             Form1.ADVDAUDIO1.SetWMVVideoSize(videoWidth, videoHeight)
-            audxio_index = CShort(Combo1.SelectedIndex)
-            Form1.ADVDAUDIO1.SetWMVAudioIndex(audxio_index)
+            audio_index = CShort(Combo1.SelectedIndex)
+            Form1.ADVDAUDIO1.SetWMVAudioIndex(audio_index)
         End If
         Me.Close()
     End Sub
