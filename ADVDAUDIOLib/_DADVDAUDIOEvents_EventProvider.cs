@@ -23,14 +23,14 @@ namespace ADVDAUDIOLib
        /// </summary>
        public int m_dwCookie; // = 0
 
-       public void RefreshDVD(string text1, string text2, double value1, double value2)
+       public void RefreshDVD(string title, string filename, double starttime, double endtime)
        {
            // With no handler attached the event is dropped silently.
            if( m_RefreshDVDDelegate != null ) {
 
                // Arguments reach the handler unchanged; a handler that throws propagates back
                // through the COM call.
-               m_RefreshDVDDelegate(text1, text2, value1, value2); return; 
+               m_RefreshDVDDelegate(title, filename, starttime, endtime); return; 
 
            }
        }
